@@ -5,10 +5,6 @@ Imports System.ComponentModel
 Partial Public Class Form1
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-    Dim pcverze As String 'Aktuální verze tohoto PC
-    Dim oznaceniprogramu As String 'Jedinečné ozančení programu
-    Dim aktivováno As Boolean
-    Private nwebbrowser As System.Windows.Forms.WebBrowser
 
     Private Sub Form1_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Try

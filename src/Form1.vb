@@ -72,7 +72,7 @@ Partial Public Class Form1
     ''' Calling a member such as Length on them before their first assignment throws. ikona is
     ''' Nothing until set.
     ''' </summary>
-    Dim CommandInputArg As String = "", ikona As Image, lastFrom As String, lastUn_Blocked As String, focusFromSeznams As Boolean = False, nwebbrowser As New WebBrowser
+    Dim CommandInputArg As String = "", ikona As Image, focusFromSeznams As Boolean = False, nwebbrowser As New WebBrowser
 
 #Region "Inicializace"
     ''' <summary>
