@@ -136,6 +136,17 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub KryptonButton6_Click(sender As Object, e As EventArgs) Handles KryptonButton6.Click
+        rtbBox.Text = Now & vbNewLine & "*" & vbNewLine
+    End Sub
+
+    Private Sub KryptonButton7_Click(sender As Object, e As EventArgs) Handles KryptonButton7.Click
+        Try
+            rtbBox.SaveFile(My.Application.Info.DirectoryPath & "\hist.txt", RichTextBoxStreamType.UnicodePlainText)
+        Catch
+        End Try
+    End Sub
+
     Private Sub btnOverKlic_Click(sender As System.Object, e As System.EventArgs) Handles btnOverKlic.Click
         If aktivováno = True Then
             lblActOverKlice.Text = "Program je již aktivován"

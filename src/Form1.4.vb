@@ -131,6 +131,7 @@ Partial Public Class Form1
         Try
             MYjumplist = JumpList.CreateJumpList()
             MYjumplist.ClearAllUserTasks()
+            WriteJumpList()
             timZápisJumplistu.Enabled = False
         Catch ex As Exception
             timZápisJumplistu.Enabled = False
@@ -144,7 +145,7 @@ Partial Public Class Form1
         zápsiJumplistu()
     End Sub
 
-    Private Sub KryptonNumericUpDown1_ValueChanged(sender As Object, e As EventArgs)
+    Private Sub KryptonNumericUpDown1_ValueChanged(sender As Object, e As EventArgs) Handles KryptonComboBox3.SelectedIndexChanged
         panSetZměny.StateCommon.Back.Color1 = Color.FromArgb(255, 192, 255)
         btnSetSave.Visible = True
         Refresh()
@@ -272,9 +273,8 @@ Partial Public Class Form1
             Else
                 focusFromSeznams = True
             End If
-            ' An empty lbBlocked makes this throw ArgumentOutOfRangeException, which the outer
-            ' Catch shows in a message box.
-            lbBlocked.SetSelected(0, False)
+            ' Clears the other list's selection, which re-enters the pair as described above.
+            lbBlocked.SelectedIndex = -1
             focusFromSeznams = False
 
             ' With nothing selected, SelectedIndex is -1 and this throws into the outer Catch.
@@ -375,7 +375,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub lbSeznam_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbSeznam.SelectedIndexChanged
-
+        UnBlockedList()
     End Sub
 
     ''' <summary>
@@ -397,7 +397,7 @@ Partial Public Class Form1
             Else
                 focusFromSeznams = True
             End If
-            lbSeznam.SetSelected(0, False)
+            lbSeznam.SelectedIndex = -1
             focusFromSeznams = False
 
             lblNázev.Text = lbBlocked.Items(lbBlocked.SelectedIndex)
@@ -489,7 +489,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub lbBlocked_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lbBlocked.SelectedIndexChanged
-
+        blockedlist()
     End Sub
 
 End Class

@@ -341,6 +341,9 @@ Partial Public Class Form1
         End If
 
     End Sub
+    Private Sub KryptonButton4_Click(sender As Object, e As EventArgs) Handles KryptonButton4.Click
+        XtraTabControl2_SelectedPageChanged(Nothing, Nothing)
+    End Sub
     Private Sub lblFullPath_Click(sender As Object, e As EventArgs) Handles lblFullPath.Click
         ToolTip1.Show(lblFullPath.Text, lblFullPath)
 

@@ -21,13 +21,15 @@ Namespace DevExpress.XtraTab
         Inherits TabPage
 
         Private pageImage As Image
+        Private enabledPage As Boolean = True
 
         ''' <summary>A disabled page can't be selected.</summary>
         Public Property PageEnabled As Boolean
             Get
-                Return Enabled
+                Return enabledPage
             End Get
             Set(value As Boolean)
+                enabledPage = value
                 Enabled = value
             End Set
         End Property
@@ -89,7 +91,7 @@ Namespace DevExpress.XtraTab
         End Property
 
         Protected Overrides Sub OnSelecting(e As TabControlCancelEventArgs)
-            If e.TabPage IsNot Nothing AndAlso Not e.TabPage.Enabled Then e.Cancel = True
+            If e.TabPage IsNot Nothing AndAlso Not CType(e.TabPage, XtraTabPage).PageEnabled Then e.Cancel = True
             MyBase.OnSelecting(e)
         End Sub
 

@@ -46,8 +46,21 @@ Namespace ComponentFactory.Krypton.Toolkit
         Inherits MaskedTextBox
     End Class
 
+    ''' <summary>Its plain text loads and saves as on Windows, line breaks and all, which Mono's RichTextBox drops.</summary>
     Public Class KryptonRichTextBox
         Inherits RichTextBox
+
+        Public Shadows Sub LoadFile(path As String, fileType As RichTextBoxStreamType)
+            Text = IO.File.ReadAllText(path, TextEncoding(fileType))
+        End Sub
+
+        Public Shadows Sub SaveFile(path As String, fileType As RichTextBoxStreamType)
+            IO.File.WriteAllText(path, Text, TextEncoding(fileType))
+        End Sub
+
+        Private Shared Function TextEncoding(fileType As RichTextBoxStreamType) As System.Text.Encoding
+            Return If(fileType = RichTextBoxStreamType.UnicodePlainText, System.Text.Encoding.Unicode, System.Text.Encoding.Default)
+        End Function
     End Class
 
     Public Class KryptonTrackBar
