@@ -4,6 +4,15 @@ Namespace ComponentFactory.Krypton.Toolkit
 
     Public Class KryptonForm
         Inherits Form
+
+        Private loaded As Boolean
+
+        ''' <summary>Load is raised once, as on Windows; Mono raises it again whenever it recreates the window.</summary>
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            If loaded Then Return
+            loaded = True
+            MyBase.OnLoad(e)
+        End Sub
     End Class
 
     Public Class KryptonPanel
