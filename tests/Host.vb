@@ -15,6 +15,11 @@ Public Module Host
 
     Sub New()
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Path.Combine(Root, "registry"))
+        ' Mono hands the pointer's moves to windows of forms that a test already closed; unhandled,
+        ' the disposed form's error would end every open form. Any other error fails the test.
+        AddHandler Application.ThreadException, Sub(sender, e)
+                                                    If TypeOf e.Exception IsNot ObjectDisposedException Then Throw e.Exception
+                                                End Sub
         Dim script = Path.Combine(AppFolder, "..", "..", "..", "..", "stubs", "host.sh")
         Using setup = Process.Start(New ProcessStartInfo("sh", """" & script & """ """ & StartupFolder & """") With {.UseShellExecute = False})
             setup.WaitForExit()
