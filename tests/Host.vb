@@ -11,6 +11,8 @@ Public Module Host
     Public ReadOnly Root As String = Path.Combine(Path.GetTempPath(), "gsc-tests-" & Process.GetCurrentProcess().Id)
     Public ReadOnly StartupFolder As String = Path.Combine(Root, "Startup")
     Public ReadOnly AppFolder As String = Path.GetDirectoryName(GetType(Form1).Assembly.Location)
+    Private answerer As Timer
+    Private message As String
     Public Const RunKey As String = "Software\Microsoft\Windows\CurrentVersion\Run"
 
     Sub New()
@@ -50,6 +52,10 @@ Public Module Host
         Next
         File.WriteAllText(Path.Combine(AppFolder, "set.ini"), setIni)
         If history <> "" Then File.WriteAllText(Path.Combine(AppFolder, "hist.txt"), history, Text.Encoding.Unicode)
+        answerer?.Dispose()
+        answerer = New Timer With {.Interval = 50}
+        AddHandler answerer.Tick, AddressOf AnswerOpenMessage
+        answerer.Start()
         Dim form As New Form1()
         form.Show()
         Application.DoEvents()
@@ -66,25 +72,23 @@ Public Module Host
         Return File.ReadAllText(Path.Combine(AppFolder, name))
     End Function
 
-    ''' <summary>Runs the action and answers the message box it shows, as a user would; returns its text, or Nothing.</summary>
+    ''' <summary>Runs the action; returns the text of the message box it showed, or Nothing.</summary>
     Public Function AnswerMessage(action As Action) As String
-        Dim message As String = Nothing
-        Dim answer As New Timer With {.Interval = 50}
-        AddHandler answer.Tick,
-            Sub()
-                For Each box In Application.OpenForms.Cast(Of Form)().ToArray()
-                    Dim text = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                    If text Is Nothing Then Continue For
-                    message = text.GetValue(box)
-                    Dim buttons = CType(box.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box), Button())
-                    buttons.Last(Function(b) b IsNot Nothing).PerformClick()
-                Next
-            End Sub
-        answer.Start()
+        message = Nothing
         action()
-        answer.Stop()
         Return message
     End Function
+
+    ''' <summary>Answers any open message box as a user would, with its last button, and keeps its text.</summary>
+    Private Sub AnswerOpenMessage(sender As Object, e As EventArgs)
+        For Each box In Application.OpenForms.Cast(Of Form)().ToArray()
+            Dim text = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            If text Is Nothing Then Continue For
+            message = text.GetValue(box)
+            Dim buttons = CType(box.GetType().GetField("buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box), Button())
+            buttons.Last(Function(b) b IsNot Nothing).PerformClick()
+        Next
+    End Sub
 
     ''' <summary>Raises a timer's Tick or a form's event as Windows Forms does, through its protected On method.</summary>
     Public Sub Raise(target As Object, onMethod As String)
