@@ -19,12 +19,14 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub XtraTabControl2_SelectedPageChanged(ByVal sender As Object, ByVal e As DevExpress.XtraTab.TabPageChangedEventArgs) Handles XtraTabControl2.SelectedPageChanged
         If XtraTabControl2.SelectedTabPageIndex = 1 Then
+            ' ThrowException is the three-argument overload's own default; Mono's three-argument
+            ' overload deletes a folder of that name instead of the file.
             Try
-                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tempBlocked.ini", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tempBlocked.ini", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently, FileIO.UICancelOption.ThrowException)
             Catch ex As Exception
             End Try
             Try
-                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tempItems.ini", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+                My.Computer.FileSystem.DeleteFile(My.Application.Info.DirectoryPath & "\tempItems.ini", FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently, FileIO.UICancelOption.ThrowException)
             Catch ex As Exception
             End Try
             lbSeznam.Items.Clear()

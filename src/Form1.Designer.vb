@@ -565,10 +565,10 @@ Partial Class Form1
         Me.KryptonGroup11.Panel.Controls.Add(Me.lblBlokované)
         Me.KryptonGroup11.Panel.Controls.Add(Me.lbBlocked)
         Me.KryptonGroup11.Panel.Controls.Add(Me.KryptonGroup12)
-        Me.KryptonGroup11.Anchor = CType((((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.KryptonGroup11.Location = New System.Drawing.Point(4, 4)
+        Me.KryptonGroup11.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.KryptonGroup11.Location = New System.Drawing.Point(0, 0)
         Me.KryptonGroup11.Name = "KryptonGroup11"
-        Me.KryptonGroup11.Size = New System.Drawing.Size(206, 487)
+        Me.KryptonGroup11.Size = New System.Drawing.Size(214, 495)
         Me.KryptonGroup11.TabIndex = 0
         '
         'lblPovolené
@@ -580,7 +580,6 @@ Partial Class Form1
         '
         'lbSeznam
         '
-        Me.lbSeznam.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.lbSeznam.Location = New System.Drawing.Point(6, 28)
         Me.lbSeznam.Name = "lbSeznam"
         Me.lbSeznam.Size = New System.Drawing.Size(190, 200)
@@ -595,7 +594,6 @@ Partial Class Form1
         '
         'lbBlocked
         '
-        Me.lbBlocked.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.lbBlocked.Location = New System.Drawing.Point(6, 258)
         Me.lbBlocked.Name = "lbBlocked"
         Me.lbBlocked.Size = New System.Drawing.Size(190, 150)
@@ -606,7 +604,6 @@ Partial Class Form1
         Me.KryptonGroup12.Panel.Controls.Add(Me.KryptonLabel39)
         Me.KryptonGroup12.Panel.Controls.Add(Me.pbStatistika)
         Me.KryptonGroup12.Panel.Controls.Add(Me.KryptonLabel36)
-        Me.KryptonGroup12.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.KryptonGroup12.Location = New System.Drawing.Point(6, 416)
         Me.KryptonGroup12.Name = "KryptonGroup12"
         Me.KryptonGroup12.Size = New System.Drawing.Size(190, 62)

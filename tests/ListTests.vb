@@ -97,6 +97,7 @@ Public Class ListTests
         Assert.Null(Registry.LocalMachine.OpenSubKey(RunKey).GetValue("Machine"))
         Assert.Equal("/bin/true -m", Registry.LocalMachine.OpenSubKey(RunKey & "-").GetValue("Machine"))
         Assert.Equal({"Machine"}, form.lbBlocked.Items.Cast(Of String)())
+        Assert.Empty(form.lbSeznam.Items)
         form.Close()
     End Sub
 
