@@ -271,7 +271,6 @@ Partial Class Form1
         Me.lblStavAktivace.Name = "lblStavAktivace"
         Me.lblStavAktivace.Size = New System.Drawing.Size(355, 40)
         Me.lblStavAktivace.TabIndex = 1
-        Me.lblStavAktivace.Text = "Program není aktivován."
         '
         'btnAktivovat
         '
@@ -1141,7 +1140,6 @@ Partial Class Form1
         Me.KryptonLabel12.Name = "KryptonLabel12"
         Me.KryptonLabel12.Size = New System.Drawing.Size(355, 40)
         Me.KryptonLabel12.TabIndex = 1
-        Me.KryptonLabel12.Text = "Správa programů spouštěných se systémem Windows"
         '
         'KryptonLabel13
         '
@@ -1149,7 +1147,6 @@ Partial Class Form1
         Me.KryptonLabel13.Name = "KryptonLabel13"
         Me.KryptonLabel13.Size = New System.Drawing.Size(355, 20)
         Me.KryptonLabel13.TabIndex = 2
-        Me.KryptonLabel13.Text = "Verze 2.1"
         '
         'KryptonButton1
         '
