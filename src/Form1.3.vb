@@ -5,7 +5,6 @@ Imports System.ComponentModel
 Partial Public Class Form1
     Inherits ComponentFactory.Krypton.Toolkit.KryptonForm
 
-
     Private Sub Form1_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Try
             My.Computer.FileSystem.CreateDirectory(My.Application.Info.DirectoryPath & "\" & Now.Month)
