@@ -292,6 +292,7 @@ Partial Public Class Form1
                     iconimage(lblFullPath.Text)
                     PictureBox3.Image = ikona
                 Catch ex As Exception
+                    PictureBox3.Image = Nothing
                 End Try
 
             ElseIf iniItems.ReadString(lblNázev.Text, "from", "not") = "FC" Then
@@ -313,11 +314,11 @@ Partial Public Class Form1
                 lblFullPath.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run", lblNázev.Text, "nenalezeno")
 
                 Dim jmeno As String = lblFullPath.Text
-                ' A quoted command is cut down to the program path: the leading quote is dropped,
-                ' then, after the first '.', text is cut from the first quote, space or hyphen.
-                ' For example, "C:\Apps\tool.exe" -min becomes C:\Apps\tool.exe. The loop has no
-                ' exit test; it ends when Chars(i) runs past the end and the bare Catch swallows
-                ' the IndexOutOfRangeException.
+                ' The icon is taken from the program path. A quoted command is cut down to it: the
+                ' leading quote is dropped, then, after the first '.', text is cut from the first
+                ' quote, space or hyphen. For example, "C:\Apps\tool.exe" -min becomes
+                ' C:\Apps\tool.exe. The loop has no exit test; it ends when Chars(i) runs past the
+                ' end and the bare Catch swallows the IndexOutOfRangeException.
                 If jmeno.Chars(0) = """" Then
                     jmeno = jmeno.Remove(0, 1)
                     Dim bodaFound As Boolean = False
@@ -337,6 +338,12 @@ Partial Public Class Form1
                     Catch
                     End Try
                 End If
+                Try
+                    iconimage(jmeno)
+                    PictureBox3.Image = ikona
+                Catch ex As Exception
+                    PictureBox3.Image = Nothing
+                End Try
 
             ElseIf iniItems.ReadString(lblNázev.Text, "from", "not") = "RC" Then
                 lastFrom = "RC"
@@ -345,8 +352,8 @@ Partial Public Class Form1
                 lblFullPath.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", lblNázev.Text, "nenalezeno")
 
                 Dim jmeno As String = lblFullPath.Text
-                ' Same path trimming as the HKLM branch: strip the leading quote, then cut at the
-                ' first quote, space or hyphen after a '.'.
+                ' Same path trimming and icon as the HKLM branch: strip the leading quote, then cut
+                ' at the first quote, space or hyphen after a '.'.
                 If jmeno.Chars(0) = """" Then
                     jmeno = jmeno.Remove(0, 1)
                     Dim bodaFound As Boolean = False
@@ -366,6 +373,12 @@ Partial Public Class Form1
                     Catch
                     End Try
                 End If
+                Try
+                    iconimage(jmeno)
+                    PictureBox3.Image = ikona
+                Catch ex As Exception
+                    PictureBox3.Image = Nothing
+                End Try
             End If
 
         Catch ex As Exception
@@ -454,6 +467,12 @@ Partial Public Class Form1
                     Catch
                     End Try
                 End If
+                Try
+                    iconimage(jmeno)
+                    PictureBox3.Image = ikona
+                Catch ex As Exception
+                    PictureBox3.Image = Nothing
+                End Try
 
             ElseIf iniBlocked.ReadString(lblNázev.Text, "from", "not") = "RC" Then
                 lastFrom = "RC"
@@ -481,6 +500,12 @@ Partial Public Class Form1
                     Catch
                     End Try
                 End If
+                Try
+                    iconimage(jmeno)
+                    PictureBox3.Image = ikona
+                Catch ex As Exception
+                    PictureBox3.Image = Nothing
+                End Try
             End If
 
         Catch ex As Exception

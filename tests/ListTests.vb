@@ -64,11 +64,14 @@ Public Class ListTests
     End Sub
 
     <Fact>
-    Public Sub BlockedRunValueShowsItsCommandAndAllowsEnable()
+    Public Sub BlockedRunValueShowsItsCommandAndProgramIconAndAllowsEnable()
+        Dim program = Path.Combine(Root, "tool.sh")
+        File.WriteAllText(program, "")
         Dim form = StartForm()
-        SetRun(Registry.CurrentUser, RunKey & "-", "Off", """/bin/true"" -x")
+        SetRun(Registry.CurrentUser, RunKey & "-", "Off", """" & program & """ -x")
         ShowStartupTab(form).lbBlocked.SelectedItem = "Off"
-        Assert.Equal("""/bin/true"" -x", form.lblFullPath.Text)
+        Assert.Equal("""" & program & """ -x", form.lblFullPath.Text)
+        Assert.NotNull(form.PictureBox3.Image)
         Assert.True(form.chbRC.Checked And form.chbBlocked.Checked)
         Assert.True(form.btnPovolit.Enabled)
         Assert.False(form.btnZakázat.Enabled)
@@ -89,13 +92,16 @@ Public Class ListTests
     End Sub
 
     <Fact>
-    Public Sub BlockingARunValueMovesItToRunMinus()
+    Public Sub BlockingARunValueShowsItsProgramIconAndMovesItToRunMinus()
+        Dim program = Path.Combine(Root, "tool.sh")
+        File.WriteAllText(program, "")
         Dim form = StartForm()
-        SetRun(Registry.LocalMachine, RunKey, "Machine", "/bin/true -m")
+        SetRun(Registry.LocalMachine, RunKey, "Machine", """" & program & """ -m")
         ShowStartupTab(form).lbSeznam.SelectedItem = "Machine"
+        Assert.NotNull(form.PictureBox3.Image)
         form.btnZakázat.PerformClick()
         Assert.Null(Registry.LocalMachine.OpenSubKey(RunKey).GetValue("Machine"))
-        Assert.Equal("/bin/true -m", Registry.LocalMachine.OpenSubKey(RunKey & "-").GetValue("Machine"))
+        Assert.Equal("""" & program & """ -m", Registry.LocalMachine.OpenSubKey(RunKey & "-").GetValue("Machine"))
         Assert.Equal({"Machine"}, form.lbBlocked.Items.Cast(Of String)())
         Assert.Empty(form.lbSeznam.Items)
         form.Close()
