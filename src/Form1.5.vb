@@ -250,13 +250,14 @@ Partial Public Class Form1
                     Process.Start(obj.Replace("""", ""))
                 Else
 
-                    ' If the value is not a file, it is split at its last space into program and
-                    ' arguments. For "C:\App\a.exe" /min (19 chars, quoted), the space is found at
-                    ' i = 4. The program becomes C:\App\a.exe and the arguments become /min. A
-                    ' value with no space, such as the default "nothing", ends in an exception
-                    ' that the Catch shows as a warning.
+                    ' If the value is not a file, it is split into program and arguments at the
+                    ' space that follows a quoted program, or else at its last space. For
+                    ' "C:\App\a.exe" /min (19 chars, quoted), the space is found at i = 4. The
+                    ' program becomes C:\App\a.exe and the arguments become /min. A value with no
+                    ' such space, such as the default "nothing", ends in an exception that the
+                    ' Catch shows as a warning.
                     For i = 0 To obj.Count
-                        If obj(obj.Count - 1 - i) = " " Then
+                        If obj(obj.Count - 1 - i) = " " And (obj(0) <> """" Or obj.Count - 1 - i = obj.IndexOf("""", 1) + 1) Then
                             ' Count - i - 1 is the index of the space, so the program part stops
                             ' just before it.
                             mysplit(0) = obj.Substring(0, obj.Count - i - 1)
@@ -281,7 +282,7 @@ Partial Public Class Form1
                 Else
 
                     For i = 0 To obj.Count
-                        If obj(obj.Count - 1 - i) = " " Then
+                        If obj(obj.Count - 1 - i) = " " And (obj(0) <> """" Or obj.Count - 1 - i = obj.IndexOf("""", 1) + 1) Then
                             mysplit(0) = obj.Substring(0, obj.Count - i - 1)
                             mysplit(0) = mysplit(0).Replace("""", "")
                             mysplit(1) = obj.Substring(obj.Count - i, i)
@@ -302,7 +303,7 @@ Partial Public Class Form1
                 Else
 
                     For i = 0 To obj.Count
-                        If obj(obj.Count - 1 - i) = " " Then
+                        If obj(obj.Count - 1 - i) = " " And (obj(0) <> """" Or obj.Count - 1 - i = obj.IndexOf("""", 1) + 1) Then
                             mysplit(0) = obj.Substring(0, obj.Count - i - 1)
                             mysplit(0) = mysplit(0).Replace("""", "")
                             mysplit(1) = obj.Substring(obj.Count - i, i)
@@ -323,7 +324,7 @@ Partial Public Class Form1
                 Else
 
                     For i = 0 To obj.Count
-                        If obj(obj.Count - 1 - i) = " " Then
+                        If obj(obj.Count - 1 - i) = " " And (obj(0) <> """" Or obj.Count - 1 - i = obj.IndexOf("""", 1) + 1) Then
                             mysplit(0) = obj.Substring(0, obj.Count - i - 1)
                             mysplit(0) = mysplit(0).Replace("""", "")
                             mysplit(1) = obj.Substring(obj.Count - i, i)

@@ -135,13 +135,13 @@ Public Class ListTests
 
     <Fact>
     Public Sub StartSplitsARunValueIntoProgramAndArguments()
-        Dim marker = Path.Combine(Root, "started with arguments")
-        File.Delete(marker)
+        Dim markers = {Path.Combine(Root, "first"), Path.Combine(Root, "second")}
+        Array.ForEach(markers, AddressOf File.Delete)
         Dim form = StartForm()
-        SetRun(Registry.CurrentUser, RunKey, "Touch", """/usr/bin/touch"" " & marker.Replace(" ", "_"))
+        SetRun(Registry.CurrentUser, RunKey, "Touch", """/usr/bin/touch"" " & String.Join(" ", markers))
         ShowStartupTab(form).lbSeznam.SelectedItem = "Touch"
         form.KryptonButton5.PerformClick()
-        Assert.True(Threading.SpinWait.SpinUntil(Function() File.Exists(marker.Replace(" ", "_")), 5000))
+        Assert.True(Threading.SpinWait.SpinUntil(Function() markers.All(AddressOf File.Exists), 5000))
         form.Close()
     End Sub
 End Class
