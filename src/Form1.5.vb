@@ -203,7 +203,8 @@ Partial Public Class Form1
         Return strShortCut.TargetPath
     End Function
     Private Sub bgwLoadWeb_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwLoadWeb.DoWork
-        WebBrowser1.Url = New Uri("http://startup-news.example/sc20sb.html")
+        ' The browser belongs to the window's thread, so the page is set there, not on the worker's.
+        WebBrowser1.Invoke(Sub() WebBrowser1.Url = New Uri("http://startup-news.example/sc20sb.html"))
     End Sub
     Private Sub lbSeznam_Click(sender As Object, e As EventArgs) Handles lbSeznam.Click
 
