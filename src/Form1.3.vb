@@ -282,7 +282,7 @@ DalOver:        xxActDocOverFor += 1
             FileOpen(1, My.Application.Info.DirectoryPath & "\dwn.txt", OpenMode.Input)
             xxActualText = LineInput(1)
             FileClose(1)
-            If xxActualText > pcverze Then
+            If New Version(xxActualText) > New Version(pcverze) Then
                 btnStáhnouNovouVerzi.Visible = True
                 panAktual.StateCommon.Back.Color1 = Drawing.Color.FromArgb(255, 128, 255)
                 XtraTabControl2.TabPages(0).Image = My.Resources.kopie_pink
@@ -293,6 +293,7 @@ DalOver:        xxActDocOverFor += 1
                 Me.Refresh()
             End If
         Catch ex As Exception
+            FileClose(1)
             btnStáhnouNovouVerzi.Visible = False
             panAktual.StateCommon.Back.Color1 = Drawing.Color.FromArgb(255, 192, 255)
             Me.Refresh()
