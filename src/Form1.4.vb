@@ -240,10 +240,10 @@ Partial Public Class Form1
             KryptonLabel24.Text = "Stav nastavení: Neuložené změny"
             btnSetSave.Visible = True
             Refresh()
-
-            ' The control holds a percentage while Opacity expects 0 to 1, so 75 becomes 0.75.
-            Me.Opacity = numOpacity.Value / 100
         End If
+
+        ' The control holds a percentage while Opacity expects 0 to 1, so 75 becomes 0.75.
+        Me.Opacity = numOpacity.Value / 100
     End Sub
 
     Private Sub KryptonButton3_Click(sender As Object, e As EventArgs) Handles KryptonButton3.Click
