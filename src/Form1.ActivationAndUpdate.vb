@@ -269,10 +269,10 @@ DalOver:        xxActDocOverFor += 1
     End Sub
 
     Private Sub timKontrolaAktualizace_Tick(sender As System.Object, e As System.EventArgs) Handles timKontrolaAktualizace.Tick
-        If actPokusůZkývá = 0 Then
+        If actPokusůZbývá = 0 Then
             timKontrolaAktualizace.Enabled = False
         Else
-            actPokusůZkývá = actPokusůZkývá - 1
+            actPokusůZbývá = actPokusůZbývá - 1
         End If
 
 

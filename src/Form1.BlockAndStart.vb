@@ -17,7 +17,7 @@ Partial Public Class Form1
     ''' Sets the source and state buttons from lastFrom and lastUn_Blocked, and allows only the
     ''' action that fits the state. For example, "UB" enables btnZakázat and disables btnPovolit.
     ''' </summary>
-    Sub VyznačitZdoje()
+    Sub VyznačitZdroje()
         Select Case lastFrom
             Case "FA"
                 chbFA.Checked = True
@@ -49,11 +49,11 @@ Partial Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' Clicking any source or state button calls VyznačitZdoje again, which checks the buttons that
-    ''' match the stored state.
+    ''' Clicking any source or state button calls VyznačitZdroje again, which checks the buttons
+    ''' that match the stored state.
     ''' </summary>
-    Private Sub chbUnBlovked_Click(sender As Object, e As EventArgs) Handles chbUnBlocked.Click, chbFC.Click, chbFA.Click, chbBlocked.Click, chbRA.Click, chbRC.Click
-        VyznačitZdoje()
+    Private Sub chbUnBlocked_Click(sender As Object, e As EventArgs) Handles chbUnBlocked.Click, chbFC.Click, chbFA.Click, chbBlocked.Click, chbRA.Click, chbRC.Click
+        VyznačitZdroje()
     End Sub
     Private Sub btnPovolit_Click(sender As Object, e As EventArgs) Handles btnPovolit.Click
         If (aktivováno = False) Then
@@ -192,7 +192,7 @@ Partial Public Class Form1
         XtraTabControl2_SelectedPageChanged(Nothing, Nothing)
 
     End Sub
-    Function getShorcutPath(ByVal path As String) As String
+    Function getShortcutPath(ByVal path As String) As String
         Dim strShortCut As Object
 
         ' CreateShortcut only loads the .lnk to read its target. Save is never called, so no file

@@ -127,7 +127,7 @@ Partial Public Class Form1
     ''' The timer is disabled whether or not creation throws, so the jump list is attempted only
     ''' once.
     ''' </summary>
-    Public Sub zápsiJumplistu()
+    Public Sub zápisJumplistu()
         Try
             MYjumplist = JumpList.CreateJumpList()
             MYjumplist.ClearAllUserTasks()
@@ -142,10 +142,10 @@ Partial Public Class Form1
         ' The timer is disabled before the work starts so a slow call cannot trigger a second
         ' Tick.
         timZápisJumplistu.Enabled = False
-        zápsiJumplistu()
+        zápisJumplistu()
     End Sub
 
-    Private Sub KryptonNumericUpDown1_ValueChanged(sender As Object, e As EventArgs) Handles KryptonComboBox3.SelectedIndexChanged
+    Private Sub KryptonComboBox3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles KryptonComboBox3.SelectedIndexChanged
         panSetZměny.StateCommon.Back.Color1 = Color.FromArgb(255, 192, 255)
         btnSetSave.Visible = True
         Refresh()
@@ -254,7 +254,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub KryptonButton2_Click_1(sender As Object, e As EventArgs) Handles KryptonButton2.Click
+    Private Sub KryptonButton2_Click(sender As Object, e As EventArgs) Handles KryptonButton2.Click
         Try
             System.Diagnostics.Process.Start("mailto:author@startup.example")
         Catch ex As Exception
@@ -286,9 +286,9 @@ Partial Public Class Form1
             If iniItems.ReadString(lblNázev.Text, "from", "not") = "FA" Then
                 lastFrom = "FA"
                 lastUn_Blocked = "UB"
-                VyznačitZdoje()
+                VyznačitZdroje()
                 Try
-                    lblFullPath.Text = getShorcutPath(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing") & "\" & lblNázev.Text)
+                    lblFullPath.Text = getShortcutPath(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing") & "\" & lblNázev.Text)
                     iconimage(lblFullPath.Text)
                     PictureBox3.Image = ikona
                 Catch ex As Exception
@@ -298,9 +298,9 @@ Partial Public Class Form1
             ElseIf iniItems.ReadString(lblNázev.Text, "from", "not") = "FC" Then
                 lastFrom = "FC"
                 lastUn_Blocked = "UB"
-                VyznačitZdoje()
+                VyznačitZdroje()
                 Try
-                    lblFullPath.Text = getShorcutPath(Environment.GetFolderPath(Environment.SpecialFolder.Startup) & "\" & lblNázev.Text)
+                    lblFullPath.Text = getShortcutPath(Environment.GetFolderPath(Environment.SpecialFolder.Startup) & "\" & lblNázev.Text)
                     iconimage(lblFullPath.Text)
                     PictureBox3.Image = ikona
                 Catch ex As Exception
@@ -310,7 +310,7 @@ Partial Public Class Form1
             ElseIf iniItems.ReadString(lblNázev.Text, "from", "not") = "RA" Then
                 lastFrom = "RA"
                 lastUn_Blocked = "UB"
-                VyznačitZdoje()
+                VyznačitZdroje()
                 lblFullPath.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run", lblNázev.Text, "nenalezeno")
 
                 Dim jmeno As String = lblFullPath.Text
@@ -348,7 +348,7 @@ Partial Public Class Form1
             ElseIf iniItems.ReadString(lblNázev.Text, "from", "not") = "RC" Then
                 lastFrom = "RC"
                 lastUn_Blocked = "UB"
-                VyznačitZdoje()
+                VyznačitZdroje()
                 lblFullPath.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", lblNázev.Text, "nenalezeno")
 
                 Dim jmeno As String = lblFullPath.Text
@@ -418,11 +418,11 @@ Partial Public Class Form1
             If iniBlocked.ReadString(lblNázev.Text, "from", "not") = "FA" Then
                 lastFrom = "FA"
                 lastUn_Blocked = "Bl"
-                VyznačitZdoje()
+                VyznačitZdroje()
                 Try
                     ' Blocked entries are kept beside the active ones under names with a trailing
                     ' "-": the startup folder path plus "-\", or the Run key name plus "-".
-                    lblFullPath.Text = getShorcutPath(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing") & "-\" & lblNázev.Text)
+                    lblFullPath.Text = getShortcutPath(My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\SOFTWARE\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "Common Startup", "nothing") & "-\" & lblNázev.Text)
                     iconimage(lblFullPath.Text)
                     PictureBox3.Image = ikona
                 Catch ex As Exception
@@ -432,9 +432,9 @@ Partial Public Class Form1
             ElseIf iniBlocked.ReadString(lblNázev.Text, "from", "not") = "FC" Then
                 lastFrom = "FC"
                 lastUn_Blocked = "Bl"
-                VyznačitZdoje()
+                VyznačitZdroje()
                 Try
-                    lblFullPath.Text = getShorcutPath(Environment.GetFolderPath(Environment.SpecialFolder.Startup) & "-\" & lblNázev.Text)
+                    lblFullPath.Text = getShortcutPath(Environment.GetFolderPath(Environment.SpecialFolder.Startup) & "-\" & lblNázev.Text)
                     iconimage(lblFullPath.Text)
                     PictureBox3.Image = ikona
                 Catch ex As Exception
@@ -444,7 +444,7 @@ Partial Public Class Form1
             ElseIf iniBlocked.ReadString(lblNázev.Text, "from", "not") = "RA" Then
                 lastFrom = "RA"
                 lastUn_Blocked = "Bl"
-                VyznačitZdoje()
+                VyznačitZdroje()
                 lblFullPath.Text = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run-", lblNázev.Text, "nenalezeno")
 
                 Dim jmeno As String = lblFullPath.Text
@@ -477,7 +477,7 @@ Partial Public Class Form1
             ElseIf iniBlocked.ReadString(lblNázev.Text, "from", "not") = "RC" Then
                 lastFrom = "RC"
                 lastUn_Blocked = "Bl"
-                VyznačitZdoje()
+                VyznačitZdroje()
                 lblFullPath.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run-", lblNázev.Text, "nenalezeno")
 
                 Dim jmeno As String = lblFullPath.Text

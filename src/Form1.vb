@@ -66,7 +66,7 @@ Partial Public Class Form1
     ''' aktivováno starts False on every launch. MYjumplist stays Nothing until it is assigned, so
     ''' any use before that throws.
     ''' </summary>
-    Dim actPokusůZkývá As Integer = 7, pcverze As String = "2.1", oznaceniprogramu As String = "9421", aktivováno As Boolean = False, MYjumplist As JumpList
+    Dim actPokusůZbývá As Integer = 7, pcverze As String = "2.1", oznaceniprogramu As String = "9421", aktivováno As Boolean = False, MYjumplist As JumpList
     ''' <summary>
     ''' CommandInputArg starts as an empty string, but lastFrom and lastUn_Blocked start as Nothing.
     ''' Calling a member such as Length on them before their first assignment throws. ikona is
