@@ -131,7 +131,7 @@ Partial Public Class Form1
         ini.Write("General", "LocY", Me.Location.Y)
         ini.Write("General", "SizX", Me.Size.Width)
         ini.Write("General", "SizY", Me.Size.Height)
-        ini.Write("GeneralP1", "PanV", (SplitContainer1.SplitterDistance))
+        ini.Write("GeneralP1", "PanV", SplitContainer1.SplitterDistance)
 
     End Sub
 
@@ -301,7 +301,6 @@ DalOver:        xxActDocOverFor += 1
         End Try
 
         lblWebVerze.Text = xxActualText
-        Exit Sub
 
     End Sub
 

@@ -193,14 +193,9 @@ Partial Public Class Form1
 
     End Sub
     Function getShortcutPath(ByVal path As String) As String
-        Dim strShortCut As Object
-
         ' CreateShortcut only loads the .lnk to read its target. Save is never called, so no file
-        ' is written.
-        strShortCut = CreateObject("WScript.Shell").CreateShortcut(path)
-
-        ' Late-bound member access on an Object.
-        Return strShortCut.TargetPath
+        ' is written. Its members are reached late-bound.
+        Return CreateObject("WScript.Shell").CreateShortcut(path).TargetPath
     End Function
     Private Sub bgwLoadWeb_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles bgwLoadWeb.DoWork
         ' The browser belongs to the window's thread, so the page is set there, not on the worker's.

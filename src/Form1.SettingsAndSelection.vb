@@ -396,10 +396,8 @@ Partial Public Class Form1
     ''' missing or invalid path throws, so every caller wraps this in Try.
     ''' </summary>
     Public Function iconimage(path As String) As Image
-        Dim ico As Icon = Icon.ExtractAssociatedIcon(path)
-        Dim indexImg As Image = ico.ToBitmap()
-        ikona = indexImg
-        Return indexImg
+        ikona = Icon.ExtractAssociatedIcon(path).ToBitmap()
+        Return ikona
     End Function
 
     Public Sub blockedlist()
