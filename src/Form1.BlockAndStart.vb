@@ -239,11 +239,11 @@ Partial Public Class Form1
         ElseIf chbRA.Checked = True And chbUnBlocked.Checked = True Then
             Dim mysplit(1) As String
             Try
-                Dim obj As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run", lblNázev.Text, "nothing")
+                Dim command As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run", lblNázev.Text, "nothing")
                 ' The whole value, with quotes stripped, is tried first as a file path, which
                 ' covers unquoted paths that contain spaces.
-                If My.Computer.FileSystem.FileExists(obj.Replace("""", "")) = True Then
-                    Process.Start(obj.Replace("""", ""))
+                If My.Computer.FileSystem.FileExists(command.Replace("""", "")) = True Then
+                    Process.Start(command.Replace("""", ""))
                 Else
 
                     ' If the value is not a file, it is split into program and arguments at the
@@ -252,14 +252,14 @@ Partial Public Class Form1
                     ' program becomes C:\App\a.exe and the arguments become /min. A value with no
                     ' such space, such as the default "nothing", ends in an exception that the
                     ' Catch shows as a warning.
-                    For i = 0 To obj.Count
-                        If obj(obj.Count - 1 - i) = " " And (obj(0) <> """" Or obj.Count - 1 - i = obj.IndexOf("""", 1) + 1) Then
-                            ' Count - i - 1 is the index of the space, so the program part stops
+                    For i = 0 To command.Length
+                        If command(command.Length - 1 - i) = " " And (command(0) <> """" Or command.Length - 1 - i = command.IndexOf("""", 1) + 1) Then
+                            ' Length - i - 1 is the index of the space, so the program part stops
                             ' just before it.
-                            mysplit(0) = obj.Substring(0, obj.Count - i - 1)
+                            mysplit(0) = command.Substring(0, command.Length - i - 1)
                             mysplit(0) = mysplit(0).Replace("""", "")
                             ' The last i characters are the arguments that follow the space.
-                            mysplit(1) = obj.Substring(obj.Count - i, i)
+                            mysplit(1) = command.Substring(command.Length - i, i)
                             Exit For
                         End If
                     Next
@@ -272,16 +272,16 @@ Partial Public Class Form1
             Dim mysplit(1) As String
             Try
                 ' Same split as above, applied to the blocked copy in Run-.
-                Dim obj As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run-", lblNázev.Text, "nothing")
-                If My.Computer.FileSystem.FileExists(obj.Replace("""", "")) = True Then
-                    Process.Start(obj.Replace("""", ""))
+                Dim command As String = My.Computer.Registry.GetValue("HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\Run-", lblNázev.Text, "nothing")
+                If My.Computer.FileSystem.FileExists(command.Replace("""", "")) = True Then
+                    Process.Start(command.Replace("""", ""))
                 Else
 
-                    For i = 0 To obj.Count
-                        If obj(obj.Count - 1 - i) = " " And (obj(0) <> """" Or obj.Count - 1 - i = obj.IndexOf("""", 1) + 1) Then
-                            mysplit(0) = obj.Substring(0, obj.Count - i - 1)
+                    For i = 0 To command.Length
+                        If command(command.Length - 1 - i) = " " And (command(0) <> """" Or command.Length - 1 - i = command.IndexOf("""", 1) + 1) Then
+                            mysplit(0) = command.Substring(0, command.Length - i - 1)
                             mysplit(0) = mysplit(0).Replace("""", "")
-                            mysplit(1) = obj.Substring(obj.Count - i, i)
+                            mysplit(1) = command.Substring(command.Length - i, i)
                             Exit For
                         End If
                     Next
@@ -293,16 +293,16 @@ Partial Public Class Form1
         ElseIf chbRC.Checked = True And chbBlocked.Checked = True Then
             Dim mysplit(1) As String
             Try
-                Dim obj As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run-", lblNázev.Text, "nothing")
-                If My.Computer.FileSystem.FileExists(obj.Replace("""", "")) = True Then
-                    Process.Start(obj.Replace("""", ""))
+                Dim command As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run-", lblNázev.Text, "nothing")
+                If My.Computer.FileSystem.FileExists(command.Replace("""", "")) = True Then
+                    Process.Start(command.Replace("""", ""))
                 Else
 
-                    For i = 0 To obj.Count
-                        If obj(obj.Count - 1 - i) = " " And (obj(0) <> """" Or obj.Count - 1 - i = obj.IndexOf("""", 1) + 1) Then
-                            mysplit(0) = obj.Substring(0, obj.Count - i - 1)
+                    For i = 0 To command.Length
+                        If command(command.Length - 1 - i) = " " And (command(0) <> """" Or command.Length - 1 - i = command.IndexOf("""", 1) + 1) Then
+                            mysplit(0) = command.Substring(0, command.Length - i - 1)
                             mysplit(0) = mysplit(0).Replace("""", "")
-                            mysplit(1) = obj.Substring(obj.Count - i, i)
+                            mysplit(1) = command.Substring(command.Length - i, i)
                             Exit For
                         End If
                     Next
@@ -314,16 +314,16 @@ Partial Public Class Form1
         ElseIf chbRC.Checked = True And chbUnBlocked.Checked = True Then
             Dim mysplit(1) As String
             Try
-                Dim obj As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", lblNázev.Text, "nothing")
-                If My.Computer.FileSystem.FileExists(obj.Replace("""", "")) = True Then
-                    Process.Start(obj.Replace("""", ""))
+                Dim command As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", lblNázev.Text, "nothing")
+                If My.Computer.FileSystem.FileExists(command.Replace("""", "")) = True Then
+                    Process.Start(command.Replace("""", ""))
                 Else
 
-                    For i = 0 To obj.Count
-                        If obj(obj.Count - 1 - i) = " " And (obj(0) <> """" Or obj.Count - 1 - i = obj.IndexOf("""", 1) + 1) Then
-                            mysplit(0) = obj.Substring(0, obj.Count - i - 1)
+                    For i = 0 To command.Length
+                        If command(command.Length - 1 - i) = " " And (command(0) <> """" Or command.Length - 1 - i = command.IndexOf("""", 1) + 1) Then
+                            mysplit(0) = command.Substring(0, command.Length - i - 1)
                             mysplit(0) = mysplit(0).Replace("""", "")
-                            mysplit(1) = obj.Substring(obj.Count - i, i)
+                            mysplit(1) = command.Substring(command.Length - i, i)
                             Exit For
                         End If
                     Next
